@@ -1,0 +1,50 @@
+' Shows the real form under the display and answers its modal dialogs, as a user would.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Module Harness
+    ''' <summary>FSA.ini beside the program, where Loadini and SaveIni keep it.</summary>
+    Function IniFile() As String
+        Return Path.Combine(Path.GetDirectoryName(GetType(frmFSAddon).Assembly.Location), "FSA.ini")
+    End Function
+
+    ''' <summary>A new folder named name under a new temp folder; each file holds "name:file".</summary>
+    Function NewFolder(ByVal name As String, ByVal ParamArray files() As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "fstru-" & Guid.NewGuid().ToString("N"), name)
+        Directory.CreateDirectory(dir)
+        For Each f In files
+            File.WriteAllText(Path.Combine(dir, f), name & ":" & f)
+        Next
+        Return dir
+    End Function
+
+    Function ShowForm() As frmFSAddon
+        Dim form As New frmFSAddon
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Runs action and answers the modal dialogs it opens, in turn, with answers (Cancel once they
+    ''' run out); returns the text each dialog showed.
+    ''' </summary>
+    Function Answer(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
+        Dim said As New List(Of String)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick,
+            Sub()
+                For Each dialog As Form In Application.OpenForms
+                    If dialog.Modal AndAlso dialog.DialogResult = DialogResult.None Then
+                        Dim text = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        said.Add(If(text Is Nothing, dialog.Text, text.GetValue(dialog)))
+                        dialog.DialogResult = If(said.Count > answers.Length, DialogResult.Cancel, answers(said.Count - 1))
+                        Exit For
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return said
+    End Function
+End Module
