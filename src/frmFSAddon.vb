@@ -181,12 +181,15 @@ Public Class frmFSAddon
         If My.Computer.FileSystem.DirectoryExists(txtSource.Text) = False Then
             MsgBox(txtSource.Text & Chr(13) & Chr(10) & " folder does not exist!")
             txtSource.Text = ""
+            Exit Sub
         ElseIf My.Computer.FileSystem.DirectoryExists(txtDest.Text) = False Then
             MsgBox(txtDest.Text & Chr(13) & Chr(10) & " folder does not exist!")
             txtSource.Text = ""
+            Exit Sub
         ElseIf My.Computer.FileSystem.DirectoryExists(txtBackup.Text) = False Then
             MsgBox(txtBackup.Text & Chr(13) & Chr(10) & " folder does not exist!")
             txtSource.Text = ""
+            Exit Sub
         End If
         '   Set progress bar
         pBar1.Minimum = 1
@@ -249,7 +252,6 @@ Public Class frmFSAddon
                 PrintLine(1, lstAddon.SelectedItems(i))
             Else
                 My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
-                PrintLine(1, lstAddon.SelectedItems(i))
             End If
             pBar1.PerformStep()
         Next i

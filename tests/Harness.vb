@@ -30,11 +30,13 @@ Module Harness
     ''' </summary>
     Function Answer(ByVal action As Action, ByVal ParamArray answers() As DialogResult) As List(Of String)
         Dim said As New List(Of String)
+        Dim answered As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
                 For Each dialog As Form In Application.OpenForms
-                    If dialog.Modal AndAlso dialog.DialogResult = DialogResult.None Then
+                    If dialog.Modal AndAlso dialog IsNot answered Then
+                        answered = dialog
                         Dim text = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         said.Add(If(text Is Nothing, dialog.Text, text.GetValue(dialog)))
                         dialog.DialogResult = If(said.Count > answers.Length, DialogResult.Cancel, answers(said.Count - 1))
