@@ -50,3 +50,37 @@ Module Harness
         Return said
     End Function
 End Module
+
+Module Output
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Function dup(ByVal fd As Integer) As Integer
+    End Function
+
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Function dup2(ByVal fd As Integer, ByVal fd2 As Integer) As Integer
+    End Function
+
+    ''' <summary>
+    ''' Runs action with standard output, which the programs it starts inherit, sent to a file, and
+    ''' returns the file's text once it holds expected (or after ten seconds).
+    ''' </summary>
+    Function Printed(ByVal action As Action, ByVal expected As String) As String
+        Dim log = Path.GetTempFileName()
+        Dim saved = dup(1)
+        Using out As New FileStream(log, FileMode.Open)
+            dup2(out.SafeFileHandle.DangerousGetHandle().ToInt32(), 1)
+            Try
+                action()
+            Finally
+                dup2(saved, 1)
+            End Try
+        End Using
+        Dim text = ""
+        For wait = 1 To 100
+            Threading.Thread.Sleep(100)
+            text = File.ReadAllText(log)
+            If text.Contains(expected) Then Exit For
+        Next
+        Return text
+    End Function
+End Module

@@ -1,0 +1,29 @@
+Public Class HostTests
+    Implements IDisposable
+
+    Private ReadOnly Form As frmFSAddon = ShowForm()
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+    End Sub
+
+    <Fact>
+    Sub OpenBackupFolderHandsTheMasterBackupFolderToExplorer()
+        Form.txtBackup.Text = ""
+        Assert.Equal({"No Backup folder selected!"}, Answer(AddressOf Form.btnOpenBUFdr.PerformClick))
+        Form.txtBackup.Text = NewFolder("Backup", "Clouds000")
+        Assert.Equal("explorer.exe opens " & Form.txtBackup.Text & "/" & vbLf & "Clouds000" & vbLf,
+                     Printed(AddressOf Form.btnOpenBUFdr.PerformClick, "Clouds000" & vbLf))
+    End Sub
+
+    <Fact>
+    Sub LinksOpenTheSiteAndTheMailProgram()
+        For Each link In {Form.lnkSYNOFENSite, Form.lnkSYNOFENEmail}
+            Dim click As Action = Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+            Dim expected = If(link Is Form.lnkSYNOFENSite, "www.bluefield.example",
+                              "Mailto:contact@bluefield.example?subject=FS Texture Replacement Utility ver 1.0.1")
+            Assert.Equal("opens " & expected & vbLf, Printed(click, vbLf))
+        Next
+    End Sub
+End Class
