@@ -7,5 +7,5 @@ packages="mono-devel libmono-system-windows-forms4.0-cil libgdiplus xvfb xauth"
 dpkg -s $packages > /dev/null 2>&1 || { apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y $packages; }
 dotnet build tests -c Release
 cd tests/bin/Release/net48 && source ../../../../stubs/path.sh
-MONO_IOMAP=all xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    FSTRU.Tests.dll -noshadow
+nuget=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
+MONO_IOMAP=all xvfb-run -a mono "$nuget/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" FSTRU.Tests.dll -noshadow
