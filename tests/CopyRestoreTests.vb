@@ -26,6 +26,10 @@ Public Class CopyRestoreTests
         Return Answer(AddressOf Form.btnCopyFiles.PerformClick)
     End Function
 
+    ''' <summary>
+    ''' Clicks Restore Files with folder in the backup box, where the folder browser starts and is left,
+    ''' answers its confirmation with confirm and returns what was said.
+    ''' </summary>
     Function Restore(ByVal folder As String, ByVal confirm As DialogResult) As List(Of String)
         Form.txtBackup.Text = folder
         Return Answer(AddressOf Form.btnRestore.PerformClick, DialogResult.Cancel, confirm)
