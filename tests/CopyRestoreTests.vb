@@ -1,20 +1,15 @@
 Public Class CopyRestoreTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private ReadOnly Source As String = NewFolder("Clouds", "a.bmp", "b.bmp", "c.bmp")
     Private ReadOnly Dest As String = NewFolder("Scenery", "a.bmp", "b.bmp")
     Private ReadOnly Backup As String = NewFolder("Backup")
-    Private ReadOnly Form As frmFSAddon = ShowForm()
 
     Sub New()
         Form.txtSource.Text = Source
         Form.txtDest.Text = Dest
         Form.txtBackup.Text = Backup
         Form.GetFilesFolders(Source)
-    End Sub
-
-    Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
     End Sub
 
     ''' <summary>Selects the named files in the list, clicks Copy Files and returns what it said.</summary>

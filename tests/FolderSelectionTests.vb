@@ -1,12 +1,7 @@
 Public Class FolderSelectionTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private ReadOnly Source As String = NewFolder("Clouds", "a.bmp", "b.bmp")
-    Private ReadOnly Form As frmFSAddon = ShowForm()
-
-    Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
-    End Sub
 
     ''' <summary>Clicks a folder button, leaving the folder browser with folder, and returns what was said.</summary>
     Function Browse(ByVal button As Button, ByVal folder As String) As List(Of String)

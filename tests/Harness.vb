@@ -17,13 +17,6 @@ Module Harness
         Return dir
     End Function
 
-    Function ShowForm() As frmFSAddon
-        Dim form As New frmFSAddon
-        form.Show()
-        Application.DoEvents()
-        Return form
-    End Function
-
     ''' <summary>
     ''' Runs action and answers the modal dialogs it opens, in turn, with answers (Cancel once they
     ''' run out); returns the text each dialog showed.
@@ -50,6 +43,22 @@ Module Harness
         Return said
     End Function
 End Module
+
+''' <summary>A test on the real form, shown as the program shows it and closed after the test.</summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly Form As New frmFSAddon
+
+    Sub New()
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+    End Sub
+End Class
 
 Module Output
     <Runtime.InteropServices.DllImport("libc")>

@@ -1,11 +1,5 @@
 Public Class HostTests
-    Implements IDisposable
-
-    Private ReadOnly Form As frmFSAddon = ShowForm()
-
-    Sub Dispose() Implements IDisposable.Dispose
-        Form.Close()
-    End Sub
+    Inherits FormTest
 
     <Fact>
     Sub OpenBackupFolderHandsTheMasterBackupFolderToExplorer()
@@ -18,12 +12,12 @@ Public Class HostTests
 
     <Fact>
     Sub LinksOpenTheSiteAndTheMailProgram()
-        For Each link In {Form.lnkSYNOFENSite, Form.lnkSYNOFENEmail}
+        For Each target In {(Form.lnkSYNOFENSite, "www.bluefield.example"),
+                            (Form.lnkSYNOFENEmail, "Mailto:contact@bluefield.example?subject=FS Texture Replacement Utility ver 1.0.1")}
+            Dim link = target.Item1
             Dim click As Action = Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                 Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-            Dim expected = If(link Is Form.lnkSYNOFENSite, "www.bluefield.example",
-                              "Mailto:contact@bluefield.example?subject=FS Texture Replacement Utility ver 1.0.1")
-            Assert.Equal("opens " & expected & vbLf, Printed(click, vbLf))
+            Assert.Equal("opens " & target.Item2 & vbLf, Printed(click, vbLf))
         Next
     End Sub
 End Class
