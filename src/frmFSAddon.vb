@@ -47,9 +47,10 @@ Public Class frmFSAddon
     ' Subroutine to save form location and text boxes names
     Sub SaveIni(ByVal IniFile)
         FileOpen(1, IniFile, OpenMode.Output, OpenAccess.Write)
-        ' Top and Left are written as text lines and read back with Val in Loadini.
-        PrintLine(1, Me.Top)
-        PrintLine(1, Me.Left)
+        ' Top and Left are written as text lines and read back with Val in Loadini. A minimized
+        ' window stands off screen, so its normal place is written instead.
+        PrintLine(1, If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Top, Me.Top))
+        PrintLine(1, If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Left, Me.Left))
         PrintLine(1, txtSource.Text)
         PrintLine(1, txtDest.Text)
         PrintLine(1, txtBackup.Text)
@@ -84,7 +85,7 @@ Public Class frmFSAddon
     Private Sub btnSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSource.Click
         fbdFSAddon.Description = "Select the folder from which you want to copy files."
         fbdFSAddon.ShowNewFolderButton = False
-        fbdFSAddon.ShowDialog()
+        If fbdFSAddon.ShowDialog() <> DialogResult.OK Then Exit Sub
         txtSource.Text = fbdFSAddon.SelectedPath
         GetFilesFolders(fbdFSAddon.SelectedPath)
     End Sub
@@ -92,7 +93,7 @@ Public Class frmFSAddon
     Private Sub btnDest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDest.Click
         fbdFSAddon.Description = "Select the folder to which you want to copy files."
         fbdFSAddon.ShowNewFolderButton = True
-        fbdFSAddon.ShowDialog()
+        If fbdFSAddon.ShowDialog() <> DialogResult.OK Then Exit Sub
         ' The match is an exact string comparison, so only the very same path text is caught.
         If fbdFSAddon.SelectedPath = txtSource.Text Then
             MsgBox("Source and Destination folders can not be the same!", , "Select Folder error")
@@ -106,7 +107,7 @@ Public Class frmFSAddon
     Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackup.Click
         fbdFSAddon.Description = "Select or create a folder into which backup files are copied."
         fbdFSAddon.ShowNewFolderButton = True
-        fbdFSAddon.ShowDialog()
+        If fbdFSAddon.ShowDialog() <> DialogResult.OK Then Exit Sub
         If fbdFSAddon.SelectedPath = txtSource.Text Or fbdFSAddon.SelectedPath = txtDest.Text Then
             MsgBox("Can not backup to Source or Destination folders!", , "Select Folder error")
             fbdFSAddon.SelectedPath = ""
@@ -117,7 +118,7 @@ Public Class frmFSAddon
     Private Sub txtSource_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSource.Leave
         '   relax if they did not put anything here.
         If txtSource.Text = Nothing Then Exit Sub
-        If txtSource.Text = txtDest.Text Then
+        If txtSource.Text.TrimEnd("\") = txtDest.Text Then
             MsgBox("Source folder may not be the same" & Chr(13) & Chr(10) & "as the Destination folder!", , "Select Folder error")
             fbdFSAddon.SelectedPath = ""
             ' An emptied source box makes btnCopyFiles_Click stop at its blank-field check.
@@ -140,7 +141,7 @@ Public Class frmFSAddon
     Private Sub txtDest_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtDest.Leave
         '   relax if they did not put anything here.
         If txtDest.Text = Nothing Then Exit Sub
-        If txtDest.Text = txtSource.Text Then
+        If txtDest.Text.TrimEnd("\") = txtSource.Text Then
             MsgBox("Destination folder may not be the same" & Chr(13) & Chr(10) & "as the Source folder!", , "Select Folder error")
             fbdFSAddon.SelectedPath = ""
             ' After this the trim below runs on an empty string, which leaves it empty.
@@ -184,11 +185,11 @@ Public Class frmFSAddon
             Exit Sub
         ElseIf My.Computer.FileSystem.DirectoryExists(txtDest.Text) = False Then
             MsgBox(txtDest.Text & Chr(13) & Chr(10) & " folder does not exist!")
-            txtSource.Text = ""
+            txtDest.Text = ""
             Exit Sub
-        ElseIf My.Computer.FileSystem.DirectoryExists(txtBackup.Text) = False Then
+        ElseIf My.Computer.FileSystem.DirectoryExists(txtBackup.Text) = False And chkBuckup.Checked = True Then
             MsgBox(txtBackup.Text & Chr(13) & Chr(10) & " folder does not exist!")
-            txtSource.Text = ""
+            txtBackup.Text = ""
             Exit Sub
         End If
         '   Set progress bar
@@ -202,9 +203,9 @@ Public Class frmFSAddon
         Dim RestoreInfo As String
         'create new and unique backup folders for each addon in the Backup drive location
         TmpSubBUDfr = txtBackup.Text & "\" & My.Computer.FileSystem.GetName(txtSource.Text) & "000"
-        ' Only the very first backup of a source folder takes the "000" name. Every other case,
-        ' including backup switched off, falls to the numbered search below, so each copy run gets
-        ' its own new folder.
+        ' Only the very first backup of a source folder takes the "000" name. Every later backup
+        ' falls to the numbered search below, so each copy run gets its own new folder; with backup
+        ' switched off no folder is made.
         If My.Computer.FileSystem.DirectoryExists(TmpSubBUDfr) = False And chkBuckup.Checked = True Then
             '   If buckup checkbox is not checked then no need to create a buckup folder
             My.Computer.FileSystem.CreateDirectory(TmpSubBUDfr)
@@ -213,14 +214,14 @@ Public Class frmFSAddon
             ' and nothing repaints until it ends.
             Me.lblSubBU.Refresh()
             SubBUDfr = TmpSubBUDfr
-        Else
+        ElseIf chkBuckup.Checked = True Then
             'increment the folder name
             Dim Fdr As String
             Fdr = My.Computer.FileSystem.GetName(TmpSubBUDfr)
             Do Until My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(TmpSubBUDfr) & "\" & Fdr) = False
                 ' Bumps the three-digit suffix until a free name is found, e.g. "Clouds000"
                 ' becomes "Clouds001", then "Clouds002".
-                Fdr = Replace(Fdr, Strings.Right(Fdr, 3), Format(Val(Strings.Right(Fdr, 3) + 1), "#000"))
+                Fdr = Strings.Left(Fdr, Len(Fdr) - 3) & Format(Val(Strings.Right(Fdr, 3) + 1), "#000")
             Loop
             SubBUDfr = My.Computer.FileSystem.GetParentPath(TmpSubBUDfr) & "\" & Fdr
             My.Computer.FileSystem.CreateDirectory(SubBUDfr)
@@ -228,36 +229,41 @@ Public Class frmFSAddon
             Me.lblSubBU.Refresh()
         End If
         '   Save addon folder locations to a text file.
-        RestoreInfo = SubBUDfr & "\RestoreInfo.txt"
-        FileOpen(1, RestoreInfo, OpenMode.Output, OpenAccess.Write)
-        PrintLine(1, txtDest.Text)
-        PrintLine(1, lstAddon.SelectedItems.Count)
+        If chkBuckup.Checked = True Then
+            RestoreInfo = SubBUDfr & "\RestoreInfo.txt"
+            FileOpen(1, RestoreInfo, OpenMode.Output, OpenAccess.Write)
+            PrintLine(1, txtDest.Text)
+            PrintLine(1, lstAddon.SelectedItems.Count)
+        End If
 
         Dim Destfile As String
         Dim SrcFile As String
         ' Full paths are rebuilt as folder & "\" & name, so the path boxes must hold no trailing
         ' backslash; the Leave handlers trim it.
-        For i = 0 To lstAddon.SelectedItems.Count - 1
-            'add back the path informaion for the source folder and files
-            SrcFile = txtSource.Text & "\" & lstAddon.SelectedItems(i)
-            'add back the path informaion for the Dest folder and files
-            Destfile = txtDest.Text & "\" & lstAddon.SelectedItems(i)
+        Try
+            For i = 0 To lstAddon.SelectedItems.Count - 1
+                'add back the path informaion for the source folder and files
+                SrcFile = txtSource.Text & "\" & lstAddon.SelectedItems(i)
+                'add back the path informaion for the Dest folder and files
+                Destfile = txtDest.Text & "\" & lstAddon.SelectedItems(i)
 
-            ' The old file is copied out before the new one overwrites it. The backup folder was
-            ' just created, so the copy without overwrite finds no file there already.
-            If My.Computer.FileSystem.FileExists(Destfile) And chkBuckup.Checked = True Then
-                '   If buckup checkbox is not checked then no need to copy replaced file to buckup folder
-                My.Computer.FileSystem.CopyFile(Destfile, SubBUDfr & "\" & lstAddon.SelectedItems(i))
-                My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
-                PrintLine(1, lstAddon.SelectedItems(i))
-            Else
-                My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
-            End If
-            pBar1.PerformStep()
-        Next i
-        '   reset progress bar
-        pBar1.Value = 1
-        FileClose(1)
+                ' The old file is copied out before the new one overwrites it. The backup folder was
+                ' just created, so the copy without overwrite finds no file there already.
+                If My.Computer.FileSystem.FileExists(Destfile) And chkBuckup.Checked = True Then
+                    '   If buckup checkbox is not checked then no need to copy replaced file to buckup folder
+                    My.Computer.FileSystem.CopyFile(Destfile, SubBUDfr & "\" & lstAddon.SelectedItems(i))
+                    My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
+                    PrintLine(1, lstAddon.SelectedItems(i))
+                Else
+                    My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
+                End If
+                pBar1.PerformStep()
+            Next i
+            '   reset progress bar
+            pBar1.Value = 1
+        Finally
+            FileClose(1)
+        End Try
     End Sub
 
     Private Sub chkBuckup_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkBuckup.CheckedChanged
@@ -324,7 +330,7 @@ Public Class frmFSAddon
         fbdFSAddon.Description = "Select the folder from which you want to restore files."
         fbdFSAddon.SelectedPath = txtBackup.Text
         fbdFSAddon.ShowNewFolderButton = False
-        fbdFSAddon.ShowDialog()
+        If fbdFSAddon.ShowDialog() <> DialogResult.OK Then Exit Sub
         '   Look for the RestoreInfo.txt file in the folder
         Dim BuckupFdr As String
         ' The chosen folder must be a sub backup folder made by a copy run, since that is where
@@ -354,14 +360,17 @@ Public Class frmFSAddon
                 pBar1.Maximum = TotalFiles
                 pBar1.Value = 1
                 pBar1.Step = 1
-                Do While Not EOF(1)
-                    File = LineInput(1)
-                    ' Each file overwrites the same name in the recorded destination folder.
-                    My.Computer.FileSystem.CopyFile(SrcFdr & "\" & File, DestFdr & "\" & File, True)
-                    pBar1.PerformStep()
-                Loop
-                '   Close the file
-                FileClose(1)
+                Try
+                    Do While Not EOF(1)
+                        File = LineInput(1)
+                        ' Each file overwrites the same name in the recorded destination folder.
+                        My.Computer.FileSystem.CopyFile(SrcFdr & "\" & File, DestFdr & "\" & File, True)
+                        pBar1.PerformStep()
+                    Loop
+                Finally
+                    '   Close the file
+                    FileClose(1)
+                End Try
                 pBar1.Value = 1
             Else
                 '   Close the file

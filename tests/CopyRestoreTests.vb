@@ -22,12 +22,12 @@ Public Class CopyRestoreTests
     End Function
 
     ''' <summary>
-    ''' Clicks Restore Files with folder in the backup box, where the folder browser starts and is left,
-    ''' answers its confirmation with confirm and returns what was said.
+    ''' Clicks Restore Files with folder in the backup box, where the folder browser starts and is
+    ''' accepted, answers its confirmation with confirm and returns what was said.
     ''' </summary>
     Function Restore(ByVal folder As String, ByVal confirm As DialogResult) As List(Of String)
         Form.txtBackup.Text = folder
-        Return Answer(AddressOf Form.btnRestore.PerformClick, DialogResult.Cancel, confirm)
+        Return Answer(AddressOf Form.btnRestore.PerformClick, DialogResult.OK, confirm)
     End Function
 
     <Fact>
@@ -46,14 +46,17 @@ Public Class CopyRestoreTests
     End Sub
 
     <Fact>
-    Sub CopyWithBackupOffBacksNothingUp()
+    Sub CopyWithBackupOffBacksNothingUpAndNeedsNoBackupFolder()
         Form.chkBuckup.Checked = False
         Assert.Empty(Copy("a.bmp", "c.bmp"))
         Assert.Equal("Clouds:a.bmp", File.ReadAllText(Path.Combine(Dest, "a.bmp")))
         Assert.Equal("Clouds:c.bmp", File.ReadAllText(Path.Combine(Dest, "c.bmp")))
-        Dim folder = Path.Combine(Backup, "Clouds000")
-        Assert.Equal({Path.Combine(folder, "RestoreInfo.txt")}, Directory.GetFiles(folder))
-        Assert.Equal({Dest, " 2 "}, File.ReadAllLines(Path.Combine(folder, "RestoreInfo.txt")))
+        Assert.Empty(Directory.GetDirectories(Backup))
+
+        Form.txtBackup.Text = ""
+        File.WriteAllText(Path.Combine(Source, "b.bmp"), "Clouds:b2")
+        Assert.Empty(Copy("b.bmp"))
+        Assert.Equal("Clouds:b2", File.ReadAllText(Path.Combine(Dest, "b.bmp")))
     End Sub
 
     <Fact>
@@ -62,6 +65,7 @@ Public Class CopyRestoreTests
         Assert.Equal({"Please make sure that Source, Destination, or Backup Folder boxes are Not left blank."}, Copy("a.bmp"))
         Form.txtDest.Text = Dest & "-gone"
         Assert.Equal({Dest & "-gone" & vbCrLf & " folder does not exist!"}, Copy("a.bmp"))
+        Assert.Equal({Source, ""}, {Form.txtSource.Text, Form.txtDest.Text})
         Assert.Empty(Directory.GetDirectories(Backup))
         Assert.Equal("Scenery:a.bmp", File.ReadAllText(Path.Combine(Dest, "a.bmp")))
     End Sub

@@ -3,10 +3,13 @@ Public Class FolderSelectionTests
 
     Private ReadOnly Source As String = NewFolder("Clouds", "a.bmp", "b.bmp")
 
-    ''' <summary>Clicks a folder button, leaving the folder browser with folder, and returns what was said.</summary>
-    Function Browse(ByVal button As Button, ByVal folder As String) As List(Of String)
+    ''' <summary>
+    ''' Clicks a folder button, answering the folder browser with choice while it holds folder, and
+    ''' returns what was said.
+    ''' </summary>
+    Function Browse(ByVal button As Button, ByVal folder As String, Optional ByVal choice As DialogResult = DialogResult.OK) As List(Of String)
         Form.fbdFSAddon.SelectedPath = folder
-        Return Answer(AddressOf button.PerformClick)
+        Return Answer(AddressOf button.PerformClick, choice)
     End Function
 
     ''' <summary>Types text into box, moves the focus on and returns what was said.</summary>
@@ -22,6 +25,9 @@ Public Class FolderSelectionTests
         Assert.Equal(Source, Form.txtSource.Text)
         Assert.Equal({"a.bmp", "b.bmp"}, Form.lstAddon.Items.Cast(Of String)().OrderBy(Function(name) name))
         Assert.Equal("Total files in folder: 2", Form.lblTotalFiles.Text)
+        Browse(Form.btnSource, NewFolder("Scenery"), DialogResult.Cancel)
+        Assert.Equal(Source, Form.txtSource.Text)
+        Assert.Equal(2, Form.lstAddon.Items.Count)
     End Sub
 
     <Fact>
@@ -56,6 +62,7 @@ Public Class FolderSelectionTests
         Assert.Equal("", Form.txtSource.Text)
         Form.txtSource.Text = Source
         Assert.Equal({"Destination folder may not be the same" & vbCrLf & "as the Source folder!"}, Type(Form.txtDest, Source))
+        Assert.Equal({"Destination folder may not be the same" & vbCrLf & "as the Source folder!"}, Type(Form.txtDest, Source & "\"))
         Assert.Equal("", Form.txtDest.Text)
     End Sub
 
