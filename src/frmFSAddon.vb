@@ -49,8 +49,9 @@ Public Class frmFSAddon
         FileOpen(1, IniFile, OpenMode.Output, OpenAccess.Write)
         ' Top and Left are written as text lines and read back with Val in Loadini. A minimized
         ' window stands off screen, so its normal place is written instead.
-        PrintLine(1, If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Top, Me.Top))
-        PrintLine(1, If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds.Left, Me.Left))
+        Dim Place As System.Drawing.Rectangle = If(Me.WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        PrintLine(1, Place.Top)
+        PrintLine(1, Place.Left)
         PrintLine(1, txtSource.Text)
         PrintLine(1, txtDest.Text)
         PrintLine(1, txtBackup.Text)
