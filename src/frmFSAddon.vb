@@ -199,39 +199,39 @@ Public Class frmFSAddon
         pBar1.Maximum = lstAddon.SelectedItems.Count
         pBar1.Value = 1
         pBar1.Step = 1
-        Dim TmpSubBUDfr As String
-        Dim SubBUDfr As String
+        Dim TmpSubBUFdr As String
+        Dim SubBUFdr As String
         Dim RestoreInfo As String
         'create new and unique backup folders for each addon in the Backup drive location
-        TmpSubBUDfr = txtBackup.Text & "\" & My.Computer.FileSystem.GetName(txtSource.Text) & "000"
+        TmpSubBUFdr = txtBackup.Text & "\" & My.Computer.FileSystem.GetName(txtSource.Text) & "000"
         ' Only the very first backup of a source folder takes the "000" name. Every later backup
         ' falls to the numbered search below, so each copy run gets its own new folder; with backup
         ' switched off no folder is made.
-        If My.Computer.FileSystem.DirectoryExists(TmpSubBUDfr) = False And chkBuckup.Checked = True Then
+        If My.Computer.FileSystem.DirectoryExists(TmpSubBUFdr) = False And chkBuckup.Checked = True Then
             '   If buckup checkbox is not checked then no need to create a buckup folder
-            My.Computer.FileSystem.CreateDirectory(TmpSubBUDfr)
-            Me.lblSubBU.Text = "Sub backup folder: " & My.Computer.FileSystem.GetName(TmpSubBUDfr)
+            My.Computer.FileSystem.CreateDirectory(TmpSubBUFdr)
+            Me.lblSubBU.Text = "Sub backup folder: " & My.Computer.FileSystem.GetName(TmpSubBUFdr)
             ' Refresh repaints the label now, because the copy loop below runs on the UI thread
             ' and nothing repaints until it ends.
             Me.lblSubBU.Refresh()
-            SubBUDfr = TmpSubBUDfr
+            SubBUFdr = TmpSubBUFdr
         ElseIf chkBuckup.Checked = True Then
             'increment the folder name
             Dim Fdr As String
-            Fdr = My.Computer.FileSystem.GetName(TmpSubBUDfr)
-            Do Until My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(TmpSubBUDfr) & "\" & Fdr) = False
+            Fdr = My.Computer.FileSystem.GetName(TmpSubBUFdr)
+            Do Until My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(TmpSubBUFdr) & "\" & Fdr) = False
                 ' Bumps the three-digit suffix until a free name is found, e.g. "Clouds000"
                 ' becomes "Clouds001", then "Clouds002".
                 Fdr = Strings.Left(Fdr, Len(Fdr) - 3) & Format(Val(Strings.Right(Fdr, 3) + 1), "#000")
             Loop
-            SubBUDfr = My.Computer.FileSystem.GetParentPath(TmpSubBUDfr) & "\" & Fdr
-            My.Computer.FileSystem.CreateDirectory(SubBUDfr)
-            Me.lblSubBU.Text = "Sub backup folder: " & My.Computer.FileSystem.GetName(SubBUDfr)
+            SubBUFdr = My.Computer.FileSystem.GetParentPath(TmpSubBUFdr) & "\" & Fdr
+            My.Computer.FileSystem.CreateDirectory(SubBUFdr)
+            Me.lblSubBU.Text = "Sub backup folder: " & My.Computer.FileSystem.GetName(SubBUFdr)
             Me.lblSubBU.Refresh()
         End If
         '   Save addon folder locations to a text file.
         If chkBuckup.Checked = True Then
-            RestoreInfo = SubBUDfr & "\RestoreInfo.txt"
+            RestoreInfo = SubBUFdr & "\RestoreInfo.txt"
             FileOpen(1, RestoreInfo, OpenMode.Output, OpenAccess.Write)
             PrintLine(1, txtDest.Text)
             PrintLine(1, lstAddon.SelectedItems.Count)
@@ -252,7 +252,7 @@ Public Class frmFSAddon
                 ' just created, so the copy without overwrite finds no file there already.
                 If My.Computer.FileSystem.FileExists(Destfile) And chkBuckup.Checked = True Then
                     '   If buckup checkbox is not checked then no need to copy replaced file to buckup folder
-                    My.Computer.FileSystem.CopyFile(Destfile, SubBUDfr & "\" & lstAddon.SelectedItems(i))
+                    My.Computer.FileSystem.CopyFile(Destfile, SubBUFdr & "\" & lstAddon.SelectedItems(i))
                     My.Computer.FileSystem.CopyFile(SrcFile, Destfile, True)
                     PrintLine(1, lstAddon.SelectedItems(i))
                 Else
