@@ -333,17 +333,17 @@ Public Class frmFSAddon
         fbdFSAddon.ShowNewFolderButton = False
         If fbdFSAddon.ShowDialog() <> DialogResult.OK Then Exit Sub
         '   Look for the RestoreInfo.txt file in the folder
-        Dim BuckupFdr As String
+        Dim RestoreInfo As String
         ' The chosen folder must be a sub backup folder made by a copy run, since that is where
         ' RestoreInfo.txt lives.
-        BuckupFdr = fbdFSAddon.SelectedPath & "\" & "RestoreInfo.txt"
+        RestoreInfo = fbdFSAddon.SelectedPath & "\" & "RestoreInfo.txt"
         DestFdr = Nothing
         'Confirm the restore copy process
-        If My.Computer.FileSystem.FileExists(BuckupFdr) Then
+        If My.Computer.FileSystem.FileExists(RestoreInfo) Then
             ' Restore copies from the folder holding RestoreInfo.txt, i.e. the selected sub backup
             ' folder.
-            SrcFdr = My.Computer.FileSystem.GetParentPath(BuckupFdr)
-            FileOpen(1, BuckupFdr, OpenMode.Input, OpenAccess.Read)
+            SrcFdr = My.Computer.FileSystem.GetParentPath(RestoreInfo)
+            FileOpen(1, RestoreInfo, OpenMode.Input, OpenAccess.Read)
             If Not EOF(1) Then
                 DestFdr = LineInput(1)
             End If
