@@ -120,7 +120,7 @@ Public Class frmFSAddon
         '   relax if they did not put anything here.
         If txtSource.Text = Nothing Then Exit Sub
         If txtSource.Text.TrimEnd("\") = txtDest.Text Then
-            MsgBox("Source folder may not be the same" & Chr(13) & Chr(10) & "as the Destination folder!", , "Select Folder error")
+            MsgBox("Source folder may not be the same" & vbCrLf & "as the Destination folder!", , "Select Folder error")
             fbdFSAddon.SelectedPath = ""
             ' An emptied source box makes btnCopyFiles_Click stop at its blank-field check.
             txtSource.Text = Nothing
@@ -132,7 +132,7 @@ Public Class frmFSAddon
                 '   if there is a valid folder then get the files and folders
                 GetFilesFolders(txtSource.Text)
             Else
-                MsgBox(txtSource.Text & Chr(13) & Chr(10) & " folder does not exist!")
+                MsgBox(txtSource.Text & vbCrLf & " folder does not exist!")
                 txtSource.Text = ""
                 Me.lstAddon.Items.Clear()
             End If
@@ -143,7 +143,7 @@ Public Class frmFSAddon
         '   relax if they did not put anything here.
         If txtDest.Text = Nothing Then Exit Sub
         If txtDest.Text.TrimEnd("\") = txtSource.Text Then
-            MsgBox("Destination folder may not be the same" & Chr(13) & Chr(10) & "as the Source folder!", , "Select Folder error")
+            MsgBox("Destination folder may not be the same" & vbCrLf & "as the Source folder!", , "Select Folder error")
             fbdFSAddon.SelectedPath = ""
             ' After this the trim below runs on an empty string, which leaves it empty.
             txtDest.Text = Nothing
@@ -181,15 +181,15 @@ Public Class frmFSAddon
             Exit Sub
         End If
         If My.Computer.FileSystem.DirectoryExists(txtSource.Text) = False Then
-            MsgBox(txtSource.Text & Chr(13) & Chr(10) & " folder does not exist!")
+            MsgBox(txtSource.Text & vbCrLf & " folder does not exist!")
             txtSource.Text = ""
             Exit Sub
         ElseIf My.Computer.FileSystem.DirectoryExists(txtDest.Text) = False Then
-            MsgBox(txtDest.Text & Chr(13) & Chr(10) & " folder does not exist!")
+            MsgBox(txtDest.Text & vbCrLf & " folder does not exist!")
             txtDest.Text = ""
             Exit Sub
         ElseIf My.Computer.FileSystem.DirectoryExists(txtBackup.Text) = False And chkBuckup.Checked = True Then
-            MsgBox(txtBackup.Text & Chr(13) & Chr(10) & " folder does not exist!")
+            MsgBox(txtBackup.Text & vbCrLf & " folder does not exist!")
             txtBackup.Text = ""
             Exit Sub
         End If
@@ -283,9 +283,8 @@ Public Class frmFSAddon
             MsgBox("No Backup folder selected!")
             Exit Sub
         Else
-            ' The quotes keep paths with spaces together as one argument; style 1 opens a normal
-            ' window that takes focus.
-            Shell("explorer.exe """ & txtBackup.Text & "\""", 1)
+            ' The quotes keep paths with spaces together as one argument.
+            Shell("explorer.exe """ & txtBackup.Text & "\""", AppWinStyle.NormalFocus)
         End If
 
     End Sub
@@ -347,9 +346,9 @@ Public Class frmFSAddon
             If Not EOF(1) Then
                 DestFdr = LineInput(1)
             End If
-            If MsgBox("All Files in " & Chr(13) & Chr(10) & SrcFdr & Chr(13) & Chr(10) & "Will be copied to" & Chr(13) & _
-            Chr(10) & DestFdr & Chr(13) & Chr(10) & "Any files with the same name will be overwitten." & Chr(13) & _
-            Chr(10) & "Are you sure you want to do this?", MsgBoxStyle.YesNo, "Restore") = MsgBoxResult.Yes Then
+            If MsgBox("All Files in " & vbCrLf & SrcFdr & vbCrLf & "Will be copied to" & vbCrLf & _
+            DestFdr & vbCrLf & "Any files with the same name will be overwitten." & vbCrLf & _
+            "Are you sure you want to do this?", MsgBoxStyle.YesNo, "Restore") = MsgBoxResult.Yes Then
                 '   Restore the files
                 If Not EOF(1) Then
                     ' The count only sizes the progress bar; the loop below copies every name line
@@ -386,7 +385,7 @@ Public Class frmFSAddon
         Else
             ' if RestoreInfo.txt file is not found
             MsgBox("The RestoreInfo.txt file was not found in this folder." & _
-                   Chr(13) & Chr(10) & "Please try another restore folder.")
+                   vbCrLf & "Please try another restore folder.")
             Exit Sub
         End If
     End Sub
