@@ -222,7 +222,7 @@ Public Class frmFSAddon
             Do Until My.Computer.FileSystem.DirectoryExists(My.Computer.FileSystem.GetParentPath(TmpSubBUFdr) & "\" & Fdr) = False
                 ' Bumps the three-digit suffix until a free name is found, e.g. "Clouds000"
                 ' becomes "Clouds001", then "Clouds002".
-                Fdr = Strings.Left(Fdr, Len(Fdr) - 3) & Format(Val(Strings.Right(Fdr, 3) + 1), "#000")
+                Fdr = Strings.Left(Fdr, Len(Fdr) - 3) & Format(Val(Strings.Right(Fdr, 3)) + 1, "#000")
             Loop
             SubBUFdr = My.Computer.FileSystem.GetParentPath(TmpSubBUFdr) & "\" & Fdr
             My.Computer.FileSystem.CreateDirectory(SubBUFdr)
